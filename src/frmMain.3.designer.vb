@@ -1,0 +1,4 @@
+Partial Class frmMain
+    Inherits Telerik.WinControls.UI.RadForm
+
+End Class
