@@ -29,7 +29,7 @@ Public Class frmTechMagic
         ' is used.
         Dim deviceId As Integer = CType(gridTechMagic.SelectedRows(0).Cells(0).Value, Integer)
 
-        Dim response As sr = Await BuyDevice(deviceId)
+        Dim response As sr = Await modPortTechMagic.BuyDevice(deviceId)
 
         If response.success Then
             RadMessageBox.Show("Your purchase is complete, you may enable your device from the Ships' Computer", "Tech Magic Device Purchase", MessageBoxButtons.OK, RadMessageIcon.Info)
@@ -47,7 +47,7 @@ Public Class frmTechMagic
 
         Dim deviceId As Integer = CType(gridTechMagic.SelectedRows(0).Cells(0).Value, Integer)
 
-        Dim response As sr = Await SellDevice(deviceId)
+        Dim response As sr = Await modPortTechMagic.SellDevice(deviceId)
 
         If response.success Then
             RadMessageBox.Show("Your sale is complete.  The device has been professionally removed from your ship by our technicians", "Tech Magic Device Sale", MessageBoxButtons.OK, RadMessageIcon.Info)

@@ -8,6 +8,10 @@ Module modSector
     ''' it was when a request fails.
     ''' </summary>
     Public CurrentSector As sectorInfo_ = Nothing
+    ''' <summary>
+    ''' The sector last picked at the helm, which the attack window targets.
+    ''' </summary>
+    Public SelectedSector As Integer
 
     Public Async Function ReportCabal(sectorId As Integer) As Task(Of sr)
         Dim response = Await modServerAPI.GetData($"/game/sector/{sectorId}/report_cabal")

@@ -1,6 +1,5 @@
 Imports System.Text
 Imports System.Threading.Tasks
-Imports TradeRealms.modBase
 Imports TradeRealms.modServerAPI
 
 ''' <summary>
@@ -8,7 +7,7 @@ Imports TradeRealms.modServerAPI
 ''' with their values in the path. No method here catches errors.
 ''' </summary>
 Module modSectorDeploy
-    Friend Async Function DeployPlasmaWarp(Action As String, targetSector As Integer) As Task(Of JSONReturn)
+    Friend Async Function DeployPlasmaWarp(Action As String, targetSector As Integer) As Task(Of sr)
 
         ' The anonymous member names become the JSON keys, so renaming action or targetSectorId
         ' changes what the server receives.
@@ -20,82 +19,82 @@ Module modSectorDeploy
         ' JObject.Parse throws if the reply is not a single JSON object, so an empty body or a
         ' top-level array fails here and the exception reaches the caller through the awaited
         ' task.
-        Dim jatset As JSONReturn = New JSONReturn(Newtonsoft.Json.Linq.JObject.Parse(json))
-        DeployPlasmaWarp = jatset
+        Dim jatset As sr = New sr(Newtonsoft.Json.Linq.JObject.Parse(json))
+        Return jatset
 
     End Function
 
-    Friend Async Function DeployGateWarp(Action As String, targetSector As Integer) As Task(Of JSONReturn)
+    Friend Async Function DeployGateWarp(Action As String, targetSector As Integer) As Task(Of sr)
 
         Dim body As Object = New With {
                 .action = Action, .targetSectorId = targetSector
                 }
 
         Dim json As String = Await modServerAPI.PostData("/game/deploy/gate_warp", Encoding.UTF8, Newtonsoft.Json.JsonConvert.SerializeObject(body), "application/json")
-        Dim jatset As JSONReturn = New JSONReturn(Newtonsoft.Json.Linq.JObject.Parse(json))
-        DeployGateWarp = jatset
+        Dim jatset As sr = New sr(Newtonsoft.Json.Linq.JObject.Parse(json))
+        Return jatset
 
     End Function
 
-    Friend Async Function DeployFlashWarp(Action As String, targetSector As Integer) As Task(Of JSONReturn)
+    Friend Async Function DeployFlashWarp(Action As String, targetSector As Integer) As Task(Of sr)
 
         Dim body As Object = New With {
                 .action = Action, .targetSectorId = targetSector
                 }
         Dim json As String = Await modServerAPI.PostData("/game/deploy/flash_warp", Encoding.UTF8, Newtonsoft.Json.JsonConvert.SerializeObject(body), "application/json")
 
-        Dim jatset As JSONReturn = New JSONReturn(Newtonsoft.Json.Linq.JObject.Parse(json))
-        DeployFlashWarp = jatset
+        Dim jatset As sr = New sr(Newtonsoft.Json.Linq.JObject.Parse(json))
+        Return jatset
 
     End Function
-    Public Async Function DeployGenesisDevice(planetName As String) As Task(Of JSONReturn)
+    Public Async Function DeployGenesisDevice(planetName As String) As Task(Of sr)
 
         Dim url As String = "/game/deploy/genesis/name/{0}"
         ' The planet name is inserted into the path exactly as passed, without URL encoding.
         Dim API As String = String.Format(url, planetName)
         Dim json As String = Await modServerAPI.GetData(API)
-        Dim jatset As JSONReturn = New JSONReturn(Newtonsoft.Json.Linq.JObject.Parse(json))
-        DeployGenesisDevice = jatset
+        Dim jatset As sr = New sr(Newtonsoft.Json.Linq.JObject.Parse(json))
+        Return jatset
 
     End Function
 
-    Public Async Function DeployAttackDrones(Amount As Long, DroneStatus As String) As Task(Of JSONReturn)
+    Public Async Function DeployAttackDrones(Amount As Long, DroneStatus As String) As Task(Of sr)
 
         Dim url As String = "/game/deploy/drones/{0}/status/{1}"
         ' For Amount 50 the path is "/game/deploy/drones/50/status/" followed by DroneStatus.
         Dim API As String = String.Format(url, Amount, DroneStatus)
         Dim json As String = Await modServerAPI.GetData(API)
-        Dim jatset As JSONReturn = New JSONReturn(Newtonsoft.Json.Linq.JObject.Parse(json))
-        DeployAttackDrones = jatset
+        Dim jatset As sr = New sr(Newtonsoft.Json.Linq.JObject.Parse(json))
+        Return jatset
 
     End Function
 
-    Public Async Function UnDeployAttackDrones(Amount As Integer) As Task(Of JSONReturn)
+    Public Async Function UnDeployAttackDrones(Amount As Integer) As Task(Of sr)
 
         Dim url As String = "/game/undeploy/drones/{0}"
         Dim API As String = String.Format(url, Amount)
         Dim json As String = Await modServerAPI.GetData(API)
-        Dim jatset As JSONReturn = New JSONReturn(Newtonsoft.Json.Linq.JObject.Parse(json))
-        UnDeployAttackDrones = jatset
+        Dim jatset As sr = New sr(Newtonsoft.Json.Linq.JObject.Parse(json))
+        Return jatset
 
     End Function
-    Public Async Function DeployMines(Amount As Integer, MineStatus As String) As Task(Of JSONReturn)
+    Public Async Function DeployMines(Amount As Integer, MineStatus As String) As Task(Of sr)
 
         Dim url As String = "/game/deploy/mines/{0}/status/{1}"
         Dim API As String = String.Format(url, Amount, MineStatus)
         Dim json As String = Await modServerAPI.GetData(API)
-        Dim jatset As JSONReturn = New JSONReturn(Newtonsoft.Json.Linq.JObject.Parse(json))
-        DeployMines = jatset
+        Dim jatset As sr = New sr(Newtonsoft.Json.Linq.JObject.Parse(json))
+        Return jatset
 
     End Function
 
-    Public Async Function UnDeployMines(Amount As Integer) As Task(Of JSONReturn)
+    Public Async Function UnDeployMines(Amount As Integer) As Task(Of sr)
 
         Dim url As String = "/game/undeploy/mines/{0}"
         Dim API As String = String.Format(url, Amount)
         Dim json As String = Await modServerAPI.GetData(API)
-        Dim jatset As JSONReturn = New JSONReturn(Newtonsoft.Json.Linq.JObject.Parse(json))
-        UnDeployMines = jatset
+        Dim jatset As sr = New sr(Newtonsoft.Json.Linq.JObject.Parse(json))
+        Return jatset
 
     End Function
 

@@ -31,7 +31,7 @@ Module modShipComputer
     ''' Fetches the ship log. The reply must be a JSON object, because JObject.Parse throws on
     ''' anything else, including an empty body.
     ''' </summary>
-    Public Async Function GetShipsLog() As Task(Of srvResponse_)
+    Public Async Function GetShipsLog() As Task(Of sr)
 
         Dim StartDate As String = HttpUtility.UrlEncode(Now.AddDays(-1))
 
@@ -41,7 +41,7 @@ Module modShipComputer
         Dim serverData As String
         serverData = Await GetData(api)
 
-        Dim serverResponse = New srvResponse_(JObject.Parse(serverData))
+        Dim serverResponse = New sr(JObject.Parse(serverData))
 
         ' A failed response is still returned, so callers must check success themselves.
         If serverResponse.success = False Then
@@ -56,7 +56,7 @@ Module modShipComputer
     ''' <summary>
     ''' Fetches the news feed, with the same JSON object requirement as the ship log.
     ''' </summary>
-    Public Async Function GetNews() As Task(Of srvResponse_)
+    Public Async Function GetNews() As Task(Of sr)
 
         Dim StartDate As String = HttpUtility.UrlEncode(Now.AddDays(-1))
 
@@ -66,7 +66,7 @@ Module modShipComputer
         Dim serverData As String
         serverData = Await GetData(api)
 
-        Dim serverResponse = New srvResponse_(JObject.Parse(serverData))
+        Dim serverResponse = New sr(JObject.Parse(serverData))
 
         If serverResponse.success = False Then
 

@@ -24,7 +24,7 @@ Module modStarbasePrime
     ''' <summary>
     ''' Returns the server response whether or not success is set.
     ''' </summary>
-    Friend Async Function ListWarships() As Task(Of srvResponse_)
+    Friend Async Function ListWarships() As Task(Of sr)
 
         Dim WarshipList As New List(Of warshipRank_)
 
@@ -39,7 +39,7 @@ Module modStarbasePrime
 
     End Function
 
-    Public Async Function GetWarshipList() As Task(Of srvResponse_)
+    Public Async Function GetWarshipList() As Task(Of sr)
 
         Dim api As String = "/game/starbaseprime/warships"
 
@@ -48,7 +48,7 @@ Module modStarbasePrime
         serverData = Await GetData(api)
 
         ' Throws if the reply is not a JSON object.
-        Dim serverResponse = New srvResponse_(Newtonsoft.Json.Linq.JObject.Parse(serverData))
+        Dim serverResponse = New sr(Newtonsoft.Json.Linq.JObject.Parse(serverData))
 
         Return serverResponse
 
