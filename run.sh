@@ -22,6 +22,7 @@ if [ -z "${DISPLAY:-}" ]; then
 fi
 export MONO_IOMAP=all
 dotnet build -nologo -v q tests/TradeRealms.Tests/TradeRealms.Tests.vbproj
+export TR_STUB_LOG="${TR_STUB_LOG:-$HOME/.traderealms-stub/client.log}"
 bash stubs/GameServer/start.sh
 case "${1:-test}" in
   test)

@@ -175,7 +175,10 @@ Partial Public Class frmMain
     Private Async Sub rdoHelmWarp_Click(sender As Object, e As EventArgs) Handles rdoHelmWarp1.Click, rdoHelmWarp2.Click, rdoHelmWarp3.Click, rdoHelmWarp4.Click, rdoHelmWarp5.Click, rdoHelmWarp6.Click
         Try
             SelectedSector = CInt(CType(sender, RadRadioButton).Text)
-            Await ProcessShipMoveResult(Await moveShip(SelectedSector))
+            Dim result As sr = Await moveShip(SelectedSector)
+            ' The ship is fetched first, as the sector display reads its current sector.
+            Await DisplayShip()
+            Await ProcessShipMoveResult(result)
         Catch ex As Exception
             LogException(ex)
         End Try
@@ -188,8 +191,9 @@ Partial Public Class frmMain
     Private Async Sub btnOverSpace_Click(sender As Object, e As EventArgs) Handles btnOverSpaceUp.Click, btnOverSpaceDown.Click
         Try
             Dim toSector As Integer = CurrentShip.currentSector + If(sender Is btnOverSpaceUp, 1, -1)
-            Await ProcessShipMoveResult(Await OverspaceMoveShip(toSector))
+            Dim result As sr = Await OverspaceMoveShip(toSector)
             Await DisplayShip()
+            Await ProcessShipMoveResult(result)
         Catch ex As Exception
             LogException(ex)
         End Try

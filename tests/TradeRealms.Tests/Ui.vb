@@ -101,4 +101,23 @@ Friend Module Ui
         Loop
     End Function
 
+    ''' <summary>
+    ''' Resets the stand-in's universe, opens the main window logged out, and logs in through
+    ''' File > Login as the given player; returns once the player is logged in and shown.
+    ''' </summary>
+    Friend Async Function Login(Optional email As String = "captain@localhost", Optional password As String = "captain1") As Task
+        My.MySettings.Default.AgreedEULA = True
+        If Not Main.Visible Then Main.Show()
+        If account.isLoggedIn Then Await Main.DoLogout()
+        Await modServerAPI.GetData("/test/reset")
+        Main.gridActivityLog.Rows.Clear()
+        CurrentSector = Nothing
+        Messages.Clear()
+        Typed.Enqueue(email)
+        Typed.Enqueue(password)
+        Main.miFileLogin.PerformClick()
+        Await WaitFor(Function() Typed.Count = 0 AndAlso (Messages.Count > 0 OrElse
+            account.isLoggedIn AndAlso (Main.pvMain.SelectedPage Is Main.pvpStarbasePrime OrElse CurrentSector.Sector.Id <> 0)))
+    End Function
+
 End Module
