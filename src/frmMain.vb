@@ -344,10 +344,34 @@ Partial Public Class frmMain
         Return New sr(JObject.Parse(Await GetData("/game/device/" & e.Row.Cells("ShipDeviceId").Value & "/bay/" & e.Value)))
     End Function
 
-    Private Sub gridDevices_Click(sender As Object, e As EventArgs) Handles gridShipDevices.Click, gridDeviceBay.Click
+    Private Async Sub gridDevices_Click(sender As Object, e As EventArgs) Handles gridShipDevices.Click, gridDeviceBay.Click
         Dim grid As RadGridView = sender
         If grid.CurrentRow Is Nothing Then Exit Sub
         lblShipDevicesDeviceDesc.Text = Convert.ToString(grid.CurrentRow.Cells("Description").Value)
+        If grid IsNot gridDeviceBay Then Exit Sub
+
+        ' A device of the active bay that asks for input is activated with the dialog for its InputType.
+        Dim device As shipDevice_ = CurrentShip.Devices.Find(Function(d) d.ShipDeviceId = grid.CurrentRow.Cells("ShipDeviceId").Value)
+        Dim input As String
+        Select Case device.InputType
+            Case "SECTOR_VALUE", "SECTOR"
+                Dim f As New FrmActivateDevice With {.ShipDevice = device}
+                f.ShowDialog()
+                If f.CanceledForm Then Exit Sub
+                input = f.Sector & If(device.InputType = "SECTOR_VALUE", "," & f.Amount, "")
+            Case "TEXT"
+                Dim f As New frmActivateTextDevice
+                f.lblHeaderText.Text = device.Name
+                f.ShowDialog()
+                If f.CanceledForm Then Exit Sub
+                input = f.txtInput.Text
+            Case Else
+                Exit Sub
+        End Select
+        Dim result As sr = Await ActivateDevice(device.ShipDeviceId, input)
+        UpdateActiveLog(result.desc, "#F1F1F1", 11, "", "new", DateTime.MinValue, 0)
+        Await DisplayShip()
+        DisplayDeviceConfigurations()
     End Sub
 
     Private Async Sub btnShipComputerJettisonDevice_Click(sender As Object, e As EventArgs) Handles btnShipComputerJettisonDevice.Click
@@ -380,6 +404,19 @@ Partial Public Class frmMain
 
     Private Sub rmiHelpAbout_Click(sender As Object, e As EventArgs) Handles rmiHelpAbout.Click
         FrmAbout.ShowDialog()
+    End Sub
+
+    Private Sub txtButtonTest_Click(sender As Object, e As EventArgs) Handles txtButtonTest.Click
+        UpdateActiveLog("Test", "#F1F1F1", 11, "", "new", DateTime.MinValue, 0)
+    End Sub
+
+    ''' <summary>
+    ''' Writes the activity log's messages to a file beside the client log, as a template to start from.
+    ''' </summary>
+    Private Async Sub btnCreateTemplate_Click(sender As Object, e As EventArgs) Handles btnCreateTemplate.Click
+        For i As Integer = 0 To gridActivityLog.Rows.Count - 1
+            Await WriteToLogFile(gridActivityLog.Rows(i).Cells(2).Value.ToString, "template")
+        Next
     End Sub
 
     Private Sub rmiHelpEULA_Click(sender As Object, e As EventArgs) Handles rmiHelpEULA.Click

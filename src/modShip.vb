@@ -70,6 +70,13 @@ Public Module modShip
         Return New sr(JObject.Parse(Await GetData("/game/device/" & deviceId & "/jettison")))
     End Function
 
+	''' <summary>
+	''' input is "sector", "sector,amount" or the text a device asks for; it goes URL-encoded in the path.
+	''' </summary>
+	Friend Async Function ActivateDevice(deviceId As Integer, input As String) As Task(Of sr)
+        Return New sr(JObject.Parse(Await GetData("/game/device/" & deviceId & "/activate/" & Uri.EscapeDataString(input))))
+	End Function
+
 	Friend Async Function RepairDevice(deviceId As Integer) As Task(Of sr)
         Return New sr(JObject.Parse(Await GetData("/game/device/" & deviceId & "/repair")))
 	End Function

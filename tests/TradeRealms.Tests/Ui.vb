@@ -65,7 +65,11 @@ Friend Module Ui
                 handled.Add(f)
                 ' Posted, so that the dialogs the answer opens in turn are answered too (a timer's
                 ' Tick is not raised again while its handler runs).
-                host.BeginInvoke(New Action(Sub() answer.Item2.Invoke(f)))
+                ' Once answered, the same default instance shown again is answered again.
+                host.BeginInvoke(New Action(Sub()
+                                                answer.Item2.Invoke(f)
+                                                handled.Remove(f)
+                                            End Sub))
             ElseIf f.GetType().Name.Contains("MessageBox") Then
                 handled.Add(f)
                 Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
