@@ -27,7 +27,7 @@ bash stubs/GameServer/start.sh
 case "${1:-test}" in
   test)
     mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe \
-      tests/TradeRealms.Tests/bin/Debug/net48/TradeRealms.Tests.dll -parallel none ;;
+      tests/TradeRealms.Tests/bin/Debug/net48/TradeRealms.Tests.dll -parallel none -noshadow ;;
   start)
     cd src/bin/Debug/net48 && mono TradeRealms.exe ;;
 esac

@@ -38,9 +38,11 @@ Public Class FrmAttackShip
 
     ''' <summary>
     ''' Closing continues without waiting; the rescan finishes after this handler returns at Await.
+    ''' The form is not disposed here but by the caller of ShowDialog: on Mono a dialog disposed
+    ''' before its ShowDialog loop ends (as when ShipDestroyed's wait lets this rescan finish)
+    ''' keeps that loop running for good.
     ''' </summary>
     Private Async Sub FrmAttackShip_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
         Await frmMain.RescanSector
-        Me.Dispose()
     End Sub
 End Class

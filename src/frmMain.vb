@@ -250,6 +250,9 @@ Partial Public Class frmMain
         If Await DockShip() = False Then Exit Sub
         If CurrentSector.Port.Id <> 0 Then
             frmTradingPort.ShowDialog()
+            ' Its Load adds the buttons' handlers, so each dock needs a new form.
+            frmTradingPort.Dispose()
+            Await DisplayShip()
             Exit Sub
         End If
         ' Special ports are told apart by the name the sector's SPort carries.
@@ -264,6 +267,7 @@ Partial Public Class frmMain
                 frmLegal.ShowDialog()
             Case "GALACTIC TEAMSTERS"
                 frmGalacticTeamsters.ShowDialog()
+                Await DisplayShip()
             Case "EECC"
                 FrmEECC.ShowDialog()
             Case "STARBASE PRIME"
@@ -284,11 +288,15 @@ Partial Public Class frmMain
 
     Private Sub btnBridgeAttackShip_Click(sender As Object, e As EventArgs) Handles btnBridgeAttackShip.Click
         FrmAttackShip.ShowDialog()
+        ' Disposed here, once ShowDialog has returned: see FrmAttackShip_Closing.
+        FrmAttackShip.Dispose()
     End Sub
 
     Private Sub pvMain_SelectedPageChanged(sender As Object, e As EventArgs) Handles pvMain.SelectedPageChanged
         If account.isLoggedIn = False Then Exit Sub
         If pvMain.SelectedPage Is pvpStarbasePrime Then DisplayWarshipList()
+        ' The ship's computer opens on its selected page, which loads as a page change would.
+        If pvMain.SelectedPage Is pvpShipsComputer Then pvShipComputer_SelectedPageChanged(pvShipComputer, e)
     End Sub
 
     Private Async Sub DisplayWarshipList()

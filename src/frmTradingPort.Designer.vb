@@ -629,6 +629,7 @@ Partial Class frmTradingPort
         Controls.Add(lblOxygen)
         Controls.Add(RadLabel25)
         Controls.Add(lblPower)
+        ForeColor = Color.FromArgb(241, 241, 241)
         MaximizeBox = False
         MinimizeBox = False
         Name = "frmTradingPort"

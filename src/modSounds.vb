@@ -127,6 +127,8 @@ Module modSounds
         ' With sound off or the file missing, the call returns silently.
         If My.Settings.soundEnabled = False Then Exit Sub
 
+        ' Mono's File.Exists does not read "\" as a separator (not even with MONO_IOMAP=all).
+        filename = filename.Replace("\"c, IO.Path.DirectorySeparatorChar)
         If IO.File.Exists(filename) = False Then Exit Sub
 
         If IsNothing(outputDevice) = False And PlayOver = False Then

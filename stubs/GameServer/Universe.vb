@@ -110,7 +110,7 @@ Public Class Universe
         Secs(PORT).S.PortId = 1
         Secs(PORT).Port = New PortRec With {.Id = 1, .Name = "Aurora Exchange"}
         Secs(PORT).Res = New List(Of Res)
-        For Each t In {"water Sell 500 1000 12", "crystal Buy 200 1000 45", "metal Sell 400 800 30", "carbon Buy 100 600 20", "oxygen Sell 300 500 15", "power Buy 50 1000 60"}
+        For Each t In {"water Sell 500 1000 12", "crystal Buy 200 1000 45", "metal Sell 400 800 30", "carbon Buy 595 600 20", "oxygen Sell 300 500 15", "power Buy 50 1000 60"}
             Dim f = t.Split(" "c)
             Secs(PORT).Res.Add(New Res With {.PortId = 1, .Name = f(0), .BuySell = f(1), .Amount = CInt(f(2)), .Maximum = CInt(f(3)), .Cost = CInt(f(4))})
         Next
