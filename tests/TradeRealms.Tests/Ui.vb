@@ -66,7 +66,9 @@ Friend Module Ui
                 ' Posted, so that the dialogs the answer opens in turn are answered too (a timer's
                 ' Tick is not raised again while its handler runs).
                 ' Once answered, the same default instance shown again is answered again.
-                host.BeginInvoke(New Action(Sub()
+                ' A moment's wait lets Mono finish showing it, so that its buttons take a click.
+                host.BeginInvoke(New Action(Async Sub()
+                                                Await Task.Delay(200)
                                                 answer.Item2.Invoke(f)
                                                 handled.Remove(f)
                                             End Sub))
@@ -81,7 +83,10 @@ Friend Module Ui
                     f.Close()
                 Else
                     Find(Of TextBox)(f).Text = Typed.Dequeue()
-                    host.BeginInvoke(New Action(Sub() CType(f.AcceptButton, Button).PerformClick()))
+                    host.BeginInvoke(New Action(Async Sub()
+                                                    Await Task.Delay(200)
+                                                    CType(f.AcceptButton, Button).PerformClick()
+                                                End Sub))
                 End If
             End If
         Next
