@@ -3,9 +3,10 @@ Public Class StartTests
     <Fact>
     Public Sub EulaComesFirstUntilAgreedThenMainWindowOpensLoggedOut()
         Run(Async Function()
-                ' A fresh main window, so that its Load runs.
+                ' A fresh main window and EULA, as at a program start, so that Load runs.
                 If account.isLoggedIn Then Await Main.DoLogout()
                 Main.Close()
+                My.MyProject.Forms.FrmEULA.Dispose()
                 My.MySettings.Default.AgreedEULA = False
                 ' Agree without the tick is refused; then the tick and Agree let the main window open.
                 Answer(Of FrmEULA)(Sub(f)
