@@ -149,11 +149,11 @@ Partial Public Class frmMain
         lblShipGateWarps.Text = bays.GateWarps
         lblShipFlashWarps.Text = bays.FlashWarps
 
-        pbCargoHolds.Maximum = Math.Max(CurrentShip.holds, 1)
-        pbCargoHolds.Value1 = Math.Min(HoldsInUse(), pbCargoHolds.Maximum)
+        pbCargoHolds.Maximum = CurrentShip.holds
+        pbCargoHolds.Value1 = HoldsInUse()
         pbCargoHolds.Text = HoldsInUse() & " / " & CurrentShip.holds
-        pbShipFuelGauge.Maximum = Math.Max(CurrentShip.maxfuel, 1)
-        pbShipFuelGauge.Value1 = Math.Min(CurrentShip.fuel, pbShipFuelGauge.Maximum)
+        pbShipFuelGauge.Maximum = CurrentShip.maxfuel
+        pbShipFuelGauge.Value1 = CurrentShip.fuel
         pbShipFuelGauge.Text = CurrentShip.fuel & " / " & CurrentShip.maxfuel
     End Function
 
@@ -233,8 +233,7 @@ Partial Public Class frmMain
         If result.success Then
             chkRequestTowSignature.Checked = False
             Await DisplayShip()
-            Await GetCurrentSector()
-            Await DisplaySector(CurrentSector)
+            Await RescanSector()
         End If
     End Sub
 

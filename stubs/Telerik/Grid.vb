@@ -200,10 +200,9 @@ Namespace Telerik.WinControls.UI
     Public Class GridViewCellEventArgs
         Inherits EventArgs
         Public ReadOnly Property Row As DataGridViewRow
-        Public ReadOnly Property Column As DataGridViewColumn
         Public ReadOnly Property Value As Object
-        Public Sub New(row As DataGridViewRow, column As DataGridViewColumn, value As Object)
-            Me.Row = row : Me.Column = column : Me.Value = value
+        Public Sub New(row As DataGridViewRow, value As Object)
+            Me.Row = row : Me.Value = value
         End Sub
     End Class
 
@@ -317,7 +316,7 @@ Namespace Telerik.WinControls.UI
             MyBase.OnCellEndEdit(e)
             Dim row = MyBase.Rows(e.RowIndex), v = row.Cells(e.ColumnIndex).Value
             If Not Equals(Convert.ToString(v), Convert.ToString(_oldValue)) Then
-                RaiseEvent CellValueChanged(Me, New GridViewCellEventArgs(row, Columns(e.ColumnIndex), v))
+                RaiseEvent CellValueChanged(Me, New GridViewCellEventArgs(row, v))
             End If
         End Sub
         Protected Overrides Sub OnCellDoubleClick(e As DataGridViewCellEventArgs)

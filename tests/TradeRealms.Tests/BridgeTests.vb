@@ -2,10 +2,6 @@ Imports Newtonsoft.Json.Linq
 
 Public Class BridgeTests
 
-    Private Shared Function LogText() As String
-        Return String.Join(vbLf, Enumerable.Range(0, Main.gridActivityLog.Rows.Count).Select(Function(i) CStr(Main.gridActivityLog.Rows(i).Cells(2).Value)))
-    End Function
-
     Private Shared Async Function Warp(sector As Integer) As Task
         Dim radio = {Main.rdoHelmWarp1, Main.rdoHelmWarp2, Main.rdoHelmWarp3, Main.rdoHelmWarp4, Main.rdoHelmWarp5, Main.rdoHelmWarp6}.First(Function(r) r.Text = CStr(sector))
         radio.PerformClick()

@@ -3,10 +3,6 @@ Imports Newtonsoft.Json.Linq
 
 Public Class CombatTests
 
-    Private Shared Function LogText() As String
-        Return String.Join(vbLf, Enumerable.Range(0, Main.gridActivityLog.Rows.Count).Select(Function(i) Main.gridActivityLog.Rows(i).Cells(2).Value))
-    End Function
-
     ' Items: 0 Plasma, 1 Flash, 2 Gate Warp, 3 Genesis Device, 4 Attack Drones, 5 Sector Mines.
     Private Shared Sub Deploy(item As Integer, amount As Integer, Optional undeploy As Boolean = False)
         Main.ddDeployItem.SelectedIndex = item

@@ -2,10 +2,6 @@ Imports System.Reflection
 
 Public Class ComputerTests
 
-    Private Shared Function LogText() As String
-        Return String.Join(vbLf, Enumerable.Range(0, Main.gridActivityLog.Rows.Count).Select(Function(i) CStr(Main.gridActivityLog.Rows(i).Cells(2).Value)))
-    End Function
-
     Private Shared Function Row(grid As DataGridView, shipDeviceId As Integer) As DataGridViewRow
         Return grid.Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(r) CInt(r.Cells("ShipDeviceId").Value) = shipDeviceId)
     End Function

@@ -2,10 +2,6 @@ Imports System.Reflection
 
 Public Class PortTests
 
-    Private Shared Function LogText() As String
-        Return String.Join(vbLf, Enumerable.Range(0, Main.gridActivityLog.Rows.Count).Select(Function(i) CStr(Main.gridActivityLog.Rows(i).Cells(2).Value)))
-    End Function
-
     ' Moves as the helm does: move, refresh the ship, show the result.
     Private Shared Async Function Fly(ParamArray path As Integer()) As Task
         For Each n In path

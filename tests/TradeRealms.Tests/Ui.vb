@@ -92,6 +92,11 @@ Friend Module Ui
         Next
     End Sub
 
+    '''<summary>The activity log's messages, oldest first, one a line.</summary>
+    Friend Function LogText() As String
+        Return String.Join(vbLf, Enumerable.Range(0, Main.gridActivityLog.Rows.Count).Select(Function(i) CStr(Main.gridActivityLog.Rows(i).Cells(2).Value)))
+    End Function
+
     Friend Function Find(Of T As Control)(parent As Control) As T
         For Each c As Control In parent.Controls
             If TypeOf c Is T Then Return CType(c, T)
