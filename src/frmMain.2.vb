@@ -145,6 +145,18 @@ Partial Public Class frmMain
             btnBridgeDockAtPort.ImageKey = "dock_at_port_small_disabled_1.png"
         End If
 
+        ' The Port Resources panel shows what a trading port lists, names matched case-insensitively
+        ' as frmTradingPort does; a resource it does not list, or no trading port, shows 0 and "--".
+        For Each resourceName In {"Water", "Crystal", "Metal", "Carbon", "Oxygen", "Power"}
+            Dim resource As resource_ = Nothing
+            If SectorInfo.Port.Id <> 0 AndAlso SectorInfo.Resources IsNot Nothing Then
+                resource = SectorInfo.Resources.Find(Function(r) String.Equals(r.Name, resourceName, StringComparison.OrdinalIgnoreCase))
+            End If
+            grpPortResources.Controls("lblPort" & resourceName & "Amount").Text = resource.Amount
+            grpPortResources.Controls("lblPort" & resourceName & "Value").Text = resource.Cost
+            grpPortResources.Controls("lblBridgePortBuySell" & resourceName).Text = If(resource.BuySell, "--")
+        Next
+
         ' Each field is reset to "--" first so values from the previous sector never carry over.
         lblHelmDrones.Text = "--"
         If CurrentSector.Drones.Amount > 0 Then

@@ -71,6 +71,7 @@ Partial Public Class frmMain
             CurrentShip.ActiveDeviceBay = lvDeviceBays.SelectedIndex + 1
             PopulateDeviceBay()
             Await DisplayShip()
+            DisplayDeviceBays()
         End If
     End Sub
 

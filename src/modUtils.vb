@@ -50,7 +50,7 @@ Module modUtils
         Return response
     End Function
 
-    Friend Sub LogException(ByVal ex As Exception)
+    Friend Sub LogException(ByVal ex As Exception, Optional SendToServer As Boolean = True)
         Dim Message As String = ""
 
         ' timestamp it.
@@ -70,8 +70,8 @@ Module modUtils
 
         Message = Message + "----------------------------------" + vbCrLf
         ' No extra timestamp is added, since the message already carries its time. The text is
-        ' also sent to the server.
-        Call Log(Message, False, True)
+        ' also sent to the server, unless sending is what failed.
+        Call Log(Message, False, SendToServer)
 
         Debug.WriteLine(Message)
 
@@ -233,7 +233,7 @@ Module modUtils
             Try
                 Await modServerAPI.PostData("/log/client", System.Text.Encoding.UTF8, JsonConvert.SerializeObject(msg), "application/json")
             Catch ex As Exception
-                LogException(ex)
+                LogException(ex, False)
             End Try
         End If
 

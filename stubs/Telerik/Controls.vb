@@ -75,6 +75,17 @@ Namespace Telerik.WinControls.UI
                 MyBase.Value = Math.Min(Maximum, Math.Max(Minimum, value))
             End Set
         End Property
+        ' Mono's UpDownBase leaves ChangingText set when an update writes the text the box already
+        ' holds, so the next number typed is not taken as the user's edit and Value keeps the old one.
+        Public Overrides Property Text As String
+            Get
+                Return MyBase.Text
+            End Get
+            Set(value As String)
+                MyBase.Text = value
+                ChangingText = False
+            End Set
+        End Property
     End Class
 
     Public Class StateChangedEventArgs

@@ -219,7 +219,8 @@ Namespace Telerik.WinControls.UI
     End Class
 
     ' Telerik's events replace DataGridView's own CellFormatting and CellValueChanged. Cell text in
-    ' "<html><span style=font-size:..;color:..>" form is shown as plain text in that size and colour.
+    ' "<html><span style=font-size:..;color:..>" form is shown as plain text in that size and colour,
+    ' its paragraphs and line breaks on one line.
     Public Class RadGridView
         Inherits DataGridView
         Private _oldValue As Object
@@ -275,6 +276,11 @@ Namespace Telerik.WinControls.UI
         Protected Overrides Sub OnBackColorChanged(e As EventArgs)
             MyBase.OnBackColorChanged(e)
             BackgroundColor = BackColor
+            DefaultCellStyle.BackColor = BackColor
+        End Sub
+        Protected Overrides Sub OnForeColorChanged(e As EventArgs)
+            MyBase.OnForeColorChanged(e)
+            DefaultCellStyle.ForeColor = ForeColor
         End Sub
 
         Protected Overrides Sub OnCellFormatting(e As DataGridViewCellFormattingEventArgs)
@@ -300,7 +306,8 @@ Namespace Telerik.WinControls.UI
                     If m.Success Then .ForeColor = ColorTranslator.FromHtml(m.Groups(1).Value)
                     m = Regex.Match(.Text, "font-size:\s*(\d+)")
                     If m.Success AndAlso .Font IsNot Nothing Then .Font = New Font(.Font.FontFamily, CSng(m.Groups(1).Value), .Font.Style)
-                    .Text = Net.WebUtility.HtmlDecode(Regex.Replace(.Text, "<[^>]*>", ""))
+                    If .Font IsNot Nothing AndAlso row.Height < .Font.Height + 8 Then row.Height = .Font.Height + 8
+                    .Text = Net.WebUtility.HtmlDecode(Regex.Replace(Regex.Replace(.Text, "<(p|br)\b[^>]*>", " "), "<[^>]*>", ""))
                 End If
                 e.CellStyle.Font = .Font : e.CellStyle.ForeColor = .ForeColor : e.CellStyle.BackColor = .BackColor
                 If .Text <> text Then e.Value = .Text : e.FormattingApplied = True

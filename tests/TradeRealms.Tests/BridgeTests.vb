@@ -21,10 +21,13 @@ Public Class BridgeTests
                 Assert.Equal("795 / 1000", Main.pbShipFuelGauge.Text)
                 Assert.Equal({"1", "3", "5", "11", "", ""}, {Main.rdoHelmWarp1, Main.rdoHelmWarp2, Main.rdoHelmWarp3, Main.rdoHelmWarp4, Main.rdoHelmWarp5, Main.rdoHelmWarp6}.Select(Function(r) r.Text))
                 Assert.False(Main.rdoHelmWarp5.Visible)
-                ' A special port shows in gold; a hostile sector shows its owner and status.
+                Dim portPanel = Function() {Main.lblPortWaterAmount, Main.lblPortWaterValue, Main.lblBridgePortBuySellWater, Main.lblPortPowerAmount, Main.lblPortPowerValue, Main.lblBridgePortBuySellPower}.Select(Function(l) l.Text)
+                Assert.Equal({"500", "12", "Sell", "50", "60", "Buy"}, portPanel())
+                ' A special port shows in gold and has no resources; a hostile sector shows its owner and status.
                 Await Warp(3)
                 Assert.Equal("Sol", Main.lblHelmPort.Text)
                 Assert.Equal(Color.FromArgb(212, 157, 17), Main.lblHelmPort.ForeColor)
+                Assert.Equal({"0", "0", "--", "0", "0", "--"}, portPanel())
                 Await Warp(2)
                 Await Warp(11)
                 Assert.Contains("Your ship moved into a hostile sector!", LogText())

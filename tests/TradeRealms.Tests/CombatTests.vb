@@ -6,7 +6,7 @@ Public Class CombatTests
     ' Items: 0 Plasma, 1 Flash, 2 Gate Warp, 3 Genesis Device, 4 Attack Drones, 5 Sector Mines.
     Private Shared Sub Deploy(item As Integer, amount As Integer, Optional undeploy As Boolean = False)
         Main.ddDeployItem.SelectedIndex = item
-        Main.spnDeployAmount.Value = amount
+        TypeInto(Main.spnDeployAmount, amount)
         If undeploy Then Main.btnUndeployItem.PerformClick() Else Main.btnDeployItem.PerformClick()
     End Sub
 
@@ -47,6 +47,10 @@ Public Class CombatTests
                 ' 10 lose to 80 (10 mines go); 100 beat the 70 left and lose 70.
                 Assert.Equal({"190", "120"}, onBoard)
                 Assert.Matches("^Your attack on sector 11 has ended in <span [^>]+>defeat!.*\nYour attack on sector 11 has ended <span [^>]+>victorious!", LogText())
+                ' The log's Message column shows the line rendered: the losses read without tags.
+                Dim shown = Main.gridActivityLog.Columns.Cast(Of DataGridViewColumn).Single(Function(c) c.Visible AndAlso c.HeaderText = "Message")
+                Dim loss = Main.gridActivityLog.Rows(LogText().Split(vbLf).ToList().FindIndex(Function(m) m.Contains("defeat!")))
+                Assert.Matches("^Your attack on sector 11 has ended in defeat!\s+Battle Losses:\s+Drones:\s+10\s+Mines\s+:\s+0\s*$", CStr(loss.Cells(shown.Index).FormattedValue))
                 Assert.Equal("120", Main.lblShipAttackDrones.Text)
             End Function)
     End Sub

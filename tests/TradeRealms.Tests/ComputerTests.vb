@@ -96,7 +96,8 @@ Public Class ComputerTests
     Public Sub DevicesListBaysMoveShowTheirDescriptionAndJettison()
         Run(Async Function()
                 Await OpenDevices()
-                Assert.Equal({"Bay 1 (active)", "Bay 2", "Bay 3"}, Main.lvDeviceBays.Items.Cast(Of Object).Select(Function(i) i.ToString()))
+                Dim bays = Function() String.Join(", ", Main.lvDeviceBays.Items.Cast(Of Object))
+                Assert.Equal("Bay 1 (active), Bay 2, Bay 3", bays())
                 Assert.Equal(4, Main.gridDeviceBay.Rows.Count)
 
                 ClickRow(Main.gridShipDevices, 106)
@@ -105,6 +106,7 @@ Public Class ComputerTests
                 ' Bay 2 made active lists its two devices; then Safety Stop moves in.
                 Main.lvDeviceBays.SelectedIndex = 1
                 Await WaitFor(Function() CurrentShip.ActiveDeviceBay = 2 AndAlso Main.gridDeviceBay.Rows.Count = 2)
+                Await WaitFor(Function() bays() = "Bay 1, Bay 2 (active), Bay 3")
                 TypeBay(101, "2")
                 Await WaitFor(Function() Main.gridDeviceBay.Rows.Count = 3)
                 Assert.Equal(2, CurrentShip.Devices.Find(Function(d) d.ShipDeviceId = 101).BayId)

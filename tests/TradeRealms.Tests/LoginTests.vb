@@ -22,6 +22,16 @@ Public Class LoginTests
                 Assert.Contains("Logged in as Captain Vega", text)
                 Assert.Contains("web log check", text)
                 Assert.Contains("web log check", IO.File.ReadAllText(Environment.GetEnvironmentVariable("TR_STUB_LOG")))
+
+                ' A copy that cannot be sent leaves one entry in the local file, and no more.
+                Dim port = My.MySettings.Default("gamePort")
+                My.MySettings.Default("gamePort") = 1
+                Await modUtils.Log("unsent log check", True, True)
+                My.MySettings.Default("gamePort") = port
+                Await Task.Delay(500)
+                Dim added = IO.File.ReadAllText(file).Substring(text.Length)
+                Assert.Contains("unsent log check", added)
+                Assert.Single(System.Text.RegularExpressions.Regex.Matches(added, "Stack Trace:"))
             End Function)
     End Sub
 

@@ -74,10 +74,10 @@ Public Class PortTests
                 Dim f = Await Dock(Of frmSol)()
                 Await WaitFor(Function() f.lblSolFlashWarpCost.Text <> "--")
                 Assert.Equal({"500", "10", "25000"}, {f.lblSolHoldCost.Text, f.lblSolFuelCost.Text, f.lblSolGensisDeviceCost.Text})
-                f.spnSolHolds.Value = 3 : f.spnSolFuelUnit.Value = 300 : f.spnSolAttackDrones.Value = 10
                 ' The total follows when a spinner loses focus.
-                f.spnSolHolds.Focus()
-                f.spnSolAttackDrones.Focus()
+                TypeInto(f.spnSolHolds, 3) : f.spnSolFuelUnit.Focus()
+                TypeInto(f.spnSolFuelUnit, 300) : f.spnSolAttackDrones.Focus()
+                TypeInto(f.spnSolAttackDrones, 10) : f.spnSolHolds.Focus()
                 Await WaitFor(Function() f.lblSolTotalCost.Text = "5,250")
                 f.btnSolPurchase.PerformClick()
                 Await WaitFor(Function() Main.lblShipAttackDrones.Text = "210")

@@ -97,6 +97,12 @@ Friend Module Ui
         Return String.Join(vbLf, Enumerable.Range(0, Main.gridActivityLog.Rows.Count).Select(Function(i) CStr(Main.gridActivityLog.Rows(i).Cells(2).Value)))
     End Function
 
+    ''' <summary>Types a number into a spin editor's box, as the player does.</summary>
+    Friend Sub TypeInto(spin As Control, number As Integer)
+        spin.Focus()
+        Find(Of TextBox)(spin).Text = number
+    End Sub
+
     Friend Function Find(Of T As Control)(parent As Control) As T
         For Each c As Control In parent.Controls
             If TypeOf c Is T Then Return CType(c, T)
