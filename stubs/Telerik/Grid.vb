@@ -220,7 +220,7 @@ Namespace Telerik.WinControls.UI
 
     ' Telerik's events replace DataGridView's own CellFormatting and CellValueChanged. Cell text in
     ' "<html><span style=font-size:..;color:..>" form is shown as plain text in that size and colour,
-    ' its paragraphs and line breaks on one line.
+    ' its paragraphs and line breaks on one line, in a row as tall as that size needs.
     Public Class RadGridView
         Inherits DataGridView
         Private _oldValue As Object

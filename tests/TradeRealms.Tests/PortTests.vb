@@ -75,9 +75,10 @@ Public Class PortTests
                 Await WaitFor(Function() f.lblSolFlashWarpCost.Text <> "--")
                 Assert.Equal({"500", "10", "25000"}, {f.lblSolHoldCost.Text, f.lblSolFuelCost.Text, f.lblSolGensisDeviceCost.Text})
                 ' The total follows when a spinner loses focus.
-                TypeInto(f.spnSolHolds, 3) : f.spnSolFuelUnit.Focus()
-                TypeInto(f.spnSolFuelUnit, 300) : f.spnSolAttackDrones.Focus()
-                TypeInto(f.spnSolAttackDrones, 10) : f.spnSolHolds.Focus()
+                TypeInto(f.spnSolHolds, 3)
+                TypeInto(f.spnSolFuelUnit, 300)
+                TypeInto(f.spnSolAttackDrones, 10)
+                f.spnSolHolds.Focus()
                 Await WaitFor(Function() f.lblSolTotalCost.Text = "5,250")
                 f.btnSolPurchase.PerformClick()
                 Await WaitFor(Function() Main.lblShipAttackDrones.Text = "210")
