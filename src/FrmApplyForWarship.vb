@@ -58,6 +58,8 @@ Public Class FrmApplyForWarship
             Await frmMain.DisplayShip()
             Me.Close()
         Catch ex As Exception
+            LogException(ex)
+            RadMessageBox.Show(ex.Message, "Ship Creation Failed!", MessageBoxButtons.OK, RadMessageIcon.Error)
         End Try
     End Sub
 End Class

@@ -21,6 +21,8 @@ Public Class FrmAttackShip
 
     Private Sub btnAttackShip_Click(sender As Object, e As EventArgs) Handles btnAttackShip.Click
         If lstWarShipsInSector.SelectedItem Is Nothing Then Return
+        ' One attack a selection: the form closes once it is done.
+        btnAttackShip.Enabled = False
         Call AttackShip(lstWarShipsInSector.SelectedItem.Tag)
     End Sub
 

@@ -1,6 +1,7 @@
 Imports Telerik.WinControls
 
 Public Class FrmFleaMarket
+    Private appFont As Font = New Font("Segoe UI", 10, FontStyle.Regular)
 
     Private Sub FrmFleaMarket_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
@@ -12,8 +13,6 @@ Public Class FrmFleaMarket
     End Sub
 
     Private Sub gridFleaMarket_CellFormatting(sender As Object, e As Telerik.WinControls.UI.CellFormattingEventArgs) Handles gridFleaMarket.CellFormatting
-        Dim appFont As Font = New Font("Segoe UI", 10, FontStyle.Regular)
-
         e.CellElement.Font = appFont
 
     End Sub
@@ -67,6 +66,7 @@ Public Class FrmFleaMarket
                                     Telerik.WinControls.RadMessageIcon.Info)
 
                 Await frmMain.DisplayShip()
+                Await DisplayItems()
             Else
                 RadMessageBox.Show(Me, info.desc, "Flea Market Device Sale",
                                    MessageBoxButtons.OK,

@@ -25,6 +25,7 @@ Partial Public Class frmMain
             Case "USER_BANNED"
                 RadMessageBox.Show(result.desc, "Server Message", MessageBoxButtons.OK, RadMessageIcon.Error)
                 Await DoLogout()
+                Return False
             Case "SHIP_MOVE_FAILED_SNITCH_BEACON"
                 UpdateActiveLog(result.desc, "#F1F1F1", 11, "", "new", DateTime.MinValue, 0)
                 Return False
@@ -86,6 +87,7 @@ Partial Public Class frmMain
         ' The sector displayed is whatever CurrentSector holds after GetCurrentSector has run.
         Await DisplaySector(CurrentSector)
 
+        Return result.success
     End Function
 
     Friend Async Sub ShipDestroyed()

@@ -17,7 +17,7 @@ Partial Public Class frmMain
     End Sub
     Private Async Function DockShip() As Task(Of Boolean)
         ' Exceptions from the dock call are not caught here; they propagate to the caller.
-        Dim response As sr = Await modShip.DockShip() : CurrentSector = JsonConvert.DeserializeObject(Of sectorInfo.sectorInfo_)(response.data)
+        Dim response As sr = Await modShip.DockShip() : If response.success Then CurrentSector = JsonConvert.DeserializeObject(Of sectorInfo.sectorInfo_)(response.data)
         Return response.success
     End Function
 

@@ -14,21 +14,21 @@ Public Class frmSol
 
         '-- Get total cost
         Dim TotalCost As Integer = 0
-        ' The cost labels start as "--" and CDbl throws on that text, so every label, including
-        ' the hidden hunter drone one, must be filled by GetInventory first. TotalCost is an
-        ' Integer, so each addition is rounded to a whole number.
-        TotalCost += CDbl(lblSolHoldCost.Text) * Convert.ToDouble(spnSolHolds.Value)
-        TotalCost += CDbl(lblSolFuelCost.Text) * Convert.ToDouble(spnSolFuelUnit.Value)
-        TotalCost += CDbl(lblSolAttackDroneCost.Text) * Convert.ToDouble(spnSolAttackDrones.Value)
-        TotalCost += CDbl(lblSolHunterDroneCost.Text) * Convert.ToDouble(spnSolHunterDrones.Value)
-        TotalCost += CDbl(lblSolSectorMineCost.Text) * Convert.ToDouble(spnSolSectorMines.Value)
-        TotalCost += CDbl(lblSolCloakingCost.Text) * Convert.ToDouble(spnSolCloakingEnergy.Value)
-        TotalCost += CDbl(lblSolAntiCloakingCost.Text) * Convert.ToDouble(spnSolAntiCloaking.Value)
-        TotalCost += CDbl(lblSolGensisDeviceCost.Text) * Convert.ToDouble(spnSolGenesisDevices.Value)
-        TotalCost += CDbl(lblSolPlanetProbeCost.Text) * Convert.ToDouble(spnSolPlanetProbes.Value)
-        TotalCost += CDbl(lblSolPlasmaWarpCost.Text) * Convert.ToDouble(spnSolPlasmaWarps.Value)
-        TotalCost += CDbl(lblSolGateWarpCost.Text) * Convert.ToDouble(spnSolGateWarps.Value)
-        TotalCost += CDbl(lblSolFlashWarpCost.Text) * Convert.ToDouble(spnSolFlashWarps.Value)
+        ' The cost labels read "--" until GetInventory fills them; Val reads that as 0, so an
+        ' item whose price has not arrived adds nothing. TotalCost is an Integer, so each
+        ' addition is rounded to a whole number.
+        TotalCost += Val(lblSolHoldCost.Text) * Convert.ToDouble(spnSolHolds.Value)
+        TotalCost += Val(lblSolFuelCost.Text) * Convert.ToDouble(spnSolFuelUnit.Value)
+        TotalCost += Val(lblSolAttackDroneCost.Text) * Convert.ToDouble(spnSolAttackDrones.Value)
+        TotalCost += Val(lblSolHunterDroneCost.Text) * Convert.ToDouble(spnSolHunterDrones.Value)
+        TotalCost += Val(lblSolSectorMineCost.Text) * Convert.ToDouble(spnSolSectorMines.Value)
+        TotalCost += Val(lblSolCloakingCost.Text) * Convert.ToDouble(spnSolCloakingEnergy.Value)
+        TotalCost += Val(lblSolAntiCloakingCost.Text) * Convert.ToDouble(spnSolAntiCloaking.Value)
+        TotalCost += Val(lblSolGensisDeviceCost.Text) * Convert.ToDouble(spnSolGenesisDevices.Value)
+        TotalCost += Val(lblSolPlanetProbeCost.Text) * Convert.ToDouble(spnSolPlanetProbes.Value)
+        TotalCost += Val(lblSolPlasmaWarpCost.Text) * Convert.ToDouble(spnSolPlasmaWarps.Value)
+        TotalCost += Val(lblSolGateWarpCost.Text) * Convert.ToDouble(spnSolGateWarps.Value)
+        TotalCost += Val(lblSolFlashWarpCost.Text) * Convert.ToDouble(spnSolFlashWarps.Value)
         ' "N" adds group separators and two decimals; the Replace drops the ".00" tail. For
         ' example, 3 holds at 500 plus 10 fuel at 12 gives 1620, shown as "1,620".
         lblSolTotalCost.Text = TotalCost.ToString("N").Replace(".00", "")

@@ -2,10 +2,10 @@ Imports Telerik.WinControls
 Imports Telerik.WinControls.UI
 
 Public Class frmTechMagic
+    Private mFont As New System.Drawing.Font("Segoe UI", 10, FontStyle.Regular)
 
     Private Sub gridTechMagic_CellFormatting(sender As Object, e As CellFormattingEventArgs) Handles gridTechMagic.CellFormatting
 
-        Dim mFont As New System.Drawing.Font("Segoe UI", 10, FontStyle.Regular)
         e.CellElement.Font = mFont
 
     End Sub

@@ -276,7 +276,7 @@ Public Class frmTradingPort
             ' The ship is fetched before the sector because DisplayPortInfo reads the ship's holds
             ' and credits.
             Dim refreshShip As sr = Await modShip.RequestShipInfo 'Refresh the ship
-            currentShip = Newtonsoft.Json.JsonConvert.DeserializeObject(Of ship_)(refreshShip.data)
+            If refreshShip.success Then currentShip = Newtonsoft.Json.JsonConvert.DeserializeObject(Of ship_)(refreshShip.data)
             DisplayCurrentResources()
 
             Dim sectorResult As sr = Await modSector.GetCurrentSector() 'Get the port info
@@ -285,7 +285,7 @@ Public Class frmTradingPort
             If sectorResult.success Then
                 currentSector = Newtonsoft.Json.JsonConvert.DeserializeObject(Of sectorInfo.sectorInfo_)(sectorResult.data)
                 DisplayPortInfo(currentSector)
-
+                GetTradeTotals()
 
             End If
         Else

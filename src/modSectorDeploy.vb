@@ -50,8 +50,8 @@ Module modSectorDeploy
     Public Async Function DeployGenesisDevice(planetName As String) As Task(Of sr)
 
         Dim url As String = "/game/deploy/genesis/name/{0}"
-        ' The planet name is inserted into the path exactly as passed, without URL encoding.
-        Dim API As String = String.Format(url, planetName)
+        ' The planet name is escaped, so that it stays one segment of the path.
+        Dim API As String = String.Format(url, Uri.EscapeDataString(planetName))
         Dim json As String = Await modServerAPI.GetData(API)
         Dim jatset As sr = New sr(Newtonsoft.Json.Linq.JObject.Parse(json))
         Return jatset

@@ -36,7 +36,7 @@ Module modShipComputer
         Dim StartDate As String = HttpUtility.UrlEncode(Now.AddDays(-1))
 
 
-        Dim api As String = "/game/computer/shipslog?start_date="
+        Dim api As String = "/game/computer/shipslog?start_date=" & StartDate
 
         Dim serverData As String
         serverData = Await GetData(api)
@@ -61,7 +61,7 @@ Module modShipComputer
         Dim StartDate As String = HttpUtility.UrlEncode(Now.AddDays(-1))
 
 
-        Dim api As String = "/game/computer/news?start_date="
+        Dim api As String = "/game/computer/news?start_date=" & StartDate
 
         Dim serverData As String
         serverData = Await GetData(api)

@@ -68,11 +68,15 @@ Module modSounds
         RemoveHandler outputDevice.PlaybackStopped, AddressOf OnPlaybackStopped
     End Sub
 
+    ''' <summary>
+    ''' Disposes the device that stopped, which a newer sound may already have replaced.
+    ''' </summary>
     Private Sub OnPlaybackStopped(sender As Object, e As EventArgs)
+        Dim device As WaveOutEvent = sender
 
-        outputDevice.Dispose()
+        device.Dispose()
 
-        RemoveHandler outputDevice.PlaybackStopped, AddressOf OnPlaybackStopped
+        RemoveHandler device.PlaybackStopped, AddressOf OnPlaybackStopped
     End Sub
 
     ''' <summary>
@@ -98,6 +102,7 @@ Module modSounds
             concatenated = CType(audioFile1.FollowedBy(audioFile2), ConcatenatingSampleProvider)
 
         Else
+            audioFile1.Dispose()
             Exit Function
         End If
 
@@ -111,11 +116,13 @@ Module modSounds
 
         outputDevice = New WaveOutEvent()
 
-        If outputDevice Is Nothing Then
-
-            AddHandler outputDevice.PlaybackStopped, AddressOf OnPlaybackStopped
-
-        End If
+        ' Once the list has played, the device and its readers are released.
+        AddHandler outputDevice.PlaybackStopped, AddressOf OnPlaybackStopped
+        AddHandler outputDevice.PlaybackStopped, Sub()
+                                                     audioFile1.Dispose()
+                                                     audioFile2.Dispose()
+                                                     audioFile3?.Dispose()
+                                                 End Sub
 
         outputDevice.Init(concatenated)
         outputDevice.Play()
@@ -141,11 +148,9 @@ Module modSounds
 
         outputDevice = New WaveOutEvent()
 
-        If outputDevice Is Nothing Then
-
-            AddHandler outputDevice.PlaybackStopped, AddressOf OnPlaybackStopped
-
-        End If
+        ' Once the sound has played, the device and its reader are released.
+        AddHandler outputDevice.PlaybackStopped, AddressOf OnPlaybackStopped
+        AddHandler outputDevice.PlaybackStopped, Sub() audioFile.Dispose()
 
         If audioFile Is Nothing Then
             audioFile = New AudioFileReader(filename)

@@ -16,14 +16,14 @@ Module modUser
     End Function
 
     Public Async Function RequestResetPW(email As String) As Task(Of sr)
-        Return New sr(JObject.Parse(Await GetData("/account/requestreset/" & email)))
+        Return New sr(JObject.Parse(Await GetData("/account/requestreset/" & Uri.EscapeDataString(email))))
     End Function
 
     Public Async Function ResetPW(email As String, token As String, newPassword As String) As Task(Of sr)
-        Return New sr(JObject.Parse(Await GetData("/account/passreset/" & email & "/" & token & "/" & newPassword)))
+        Return New sr(JObject.Parse(Await GetData("/account/passreset/" & Uri.EscapeDataString(email) & "/" & Uri.EscapeDataString(token) & "/" & Uri.EscapeDataString(newPassword))))
     End Function
 
     Public Async Function ValidateEmail(email As String, token As String) As Task(Of sr)
-        Return New sr(JObject.Parse(Await GetData("/account/validation/" & email & "/" & token)))
+        Return New sr(JObject.Parse(Await GetData("/account/validation/" & Uri.EscapeDataString(email) & "/" & Uri.EscapeDataString(token))))
     End Function
 End Module

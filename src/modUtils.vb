@@ -37,12 +37,14 @@ Module modUtils
             ' Timeout is 2000 ms. On any failure an empty string is returned.
             request.Timeout = 2000
             ' Get the response.  
-            Dim response_ As System.Net.WebResponse = request.GetResponse()
+            Using response_ As System.Net.WebResponse = request.GetResponse()
 
-            Dim dataStream_ As Stream = response_.GetResponseStream()
+                Dim dataStream_ As Stream = response_.GetResponseStream()
 
-            Dim reader As New StreamReader(dataStream_)
-            response = reader.ReadToEnd()
+                Using reader As New StreamReader(dataStream_)
+                    response = reader.ReadToEnd()
+                End Using
+            End Using
 
         Catch ex As Exception
             Call Log("Error getting response from GetWebData: ", True, False)
@@ -59,7 +61,7 @@ Module modUtils
         Message = Message + "Thrown by: " + ex.TargetSite.ToString + vbCrLf
         Try
             Dim currentStackFrame As New System.Diagnostics.StackFrame(1)
-            Message = Message + "Method: " + currentStackFrame.GetMethod().ReflectedType.Name() + "." + System.Reflection.MethodBase.GetCurrentMethod().Name + vbCrLf
+            Message = Message + "Method: " + currentStackFrame.GetMethod().ReflectedType.Name() + "." + currentStackFrame.GetMethod().Name + vbCrLf
         Catch ex2 As Exception
 
         End Try
@@ -225,6 +227,7 @@ Module modUtils
         ' Nothing is sent unless the player is signed in.
         If account.isLoggedIn = True Then
             Dim msg As New WebLogMessage_
+            msg.PlayerId = CurrentShip.playerId
             msg.PlayerIP = configs.userInfo.ExternalIP
             msg.ClientVersion = AppVersion
             msg.CurrentSector = CurrentSector.Sector.Id

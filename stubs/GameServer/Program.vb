@@ -21,7 +21,7 @@ Public Module Program
     Private ReadOnly Sessions As New Dictionary(Of String, Integer), ClientLog As New List(Of String)
     Private ReadOnly Opt As New JsonSerializerOptions With {.IncludeFields = True, .DefaultIgnoreCondition = JsonIgnoreCondition.WhenWritingNull}
     Private U As Universe, A As String(), P As Player, S As Ship ' universe, path captures, current player and ship
-    Private Method, Segs(), Json, Auth, IP, Mime As String, Status As Integer ' the current request and answer
+    Private Method, Segs(), Json, Auth, IP, Mime As String, Status As Integer, Since As Date ' the current request and answer
     Private ReadOnly CargoKeys As String() = {"Water", "Crystal", "Metal", "Carbon", "Oxygen", "Power"}
     Private ReadOnly DeployStatus As String() = {"ATTACK_ALL_BUT_OWNER", "ATTACK_ALL_BUT_TEAM", "ATTACK_ONLY_CABAL", "DEACTIVATE"}
     Private Const SAFETY_STOP = 1, PORT_SCANNER = 9, DRONE_COORDINATOR = 24, EECC_CALLING = 25, EMERGENCY_WARP = 26, FUEL_CELL = 30, MESSAGE_BEACON = 33
@@ -57,6 +57,7 @@ Public Module Program
         SyncLock Gate
             Method = ctx.Request.Method.ToUpperInvariant() : Auth = ctx.Request.Headers.Authorization.ToString() : Json = content
             Segs = raw.Split("/"c, StringSplitOptions.RemoveEmptyEntries).Select(Function(x) Uri.UnescapeDataString(x)).ToArray()
+            If Not Date.TryParse(ctx.Request.Query("start_date").ToString(), Since) Then Since = Date.MinValue ' the logs' start_date, if any
             IP = If(remote?.ToString(), "") : Status = 200 : Mime = "application/json" : P = Nothing : S = Nothing
             Try
                 text = Route()
@@ -231,7 +232,7 @@ Public Module Program
             Dim rank = U.Ships.Select(Function(q) New With {.Id = q.id, .ShipName = q.name, .Networth = CLng(q.Credits) + q.holds * 500L + q.ForwardBays("AttackDrones") * 75L, .Achievements = New List(Of Object)})
             Return Ok("WARSHIP_LIST", "Warship ranking.", rank.OrderByDescending(Function(q) q.Networth).ToList())
         End If
-        If M("GET /game/computer/news") Then Return Ok("NEWS", "Galactic news.", U.News)
+        If M("GET /game/computer/news") Then Return Ok("NEWS", "Galactic news.", U.News.Where(Function(q) q.CreateDate >= Since).ToList())
         If M("GET /game/debts") Then Return Ok("DEBTS", "Your debts.", U.Debts.Where(Function(q) q.UserId = P.Id).ToList())
         If M("* /game/ship/create/*") Then Return CreateShip(A(0))
         If S Is Nothing Then Return No("NO_SHIP", "You have no warship.", New Dictionary(Of String, Object))
@@ -271,7 +272,7 @@ Public Module Program
         If M("GET /game/undeploy/mines/*") Then Return Undeploy(True, Nm(A(0)))
         If M("GET /game/deploy/genesis/name/*") Then Return Genesis(A(0))
         If M("POST /game/deploy/*") Then Return DeployWarp(A(0).ToLowerInvariant())
-        If M("GET /game/computer/shipslog") Then Return Ok("SHIPS_LOG", "Your ship's log.", U.Logs.Where(Function(q) q.ShipId = S.id).ToList())
+        If M("GET /game/computer/shipslog") Then Return Ok("SHIPS_LOG", "Your ship's log.", U.Logs.Where(Function(q) q.ShipId = S.id AndAlso q.CreateDate >= Since).ToList())
         If M("GET /game/port/trade/*/*/*") Then Return Trade(Nm(A(0)), A(1).ToUpperInvariant(), Nm(A(2)))
         If M("GET /game/port/sol") Then Return Ok("SOL_INVENTORY", "Sol's price list.", Universe.SolPrices.Select(Function(kv) New With {.Name = kv.Key, .Cost = kv.Value.Item1}).ToList())
         If M("POST /game/port/sol") Then Return SolPurchase()

@@ -158,6 +158,8 @@ Public Class Universe
         AddLog(st, "COMBAT", "Cabal forces sighted in sector 11.")
         AddNews("GENERAL", "Starbase Prime opens its shipyard to new captains.")
         AddNews("COMBAT", "The EECC warns of Cabal forces in sector 11.")
+        AddLog(st, "TRADE", "Bought 10 water at Aurora Exchange.") : Logs.Last.CreateDate = Now.AddDays(-3)
+        AddNews("GENERAL", "The Cabal retreats from sector 11.") : News.Last.CreateDate = Now.AddDays(-3)
     End Sub
 
     Private Function C(id As Integer, name As String, type As String, input As String, cost As Long, desc As String, Optional sold As Boolean = True) As Cat

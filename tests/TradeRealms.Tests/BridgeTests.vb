@@ -45,9 +45,9 @@ Public Class BridgeTests
                 Main.rdoHelmWarpCurrent.PerformClick()
                 Assert.Equal(1, SelectedSector)
                 ' Not a warp of sector 1.
-                Await Main.ProcessShipMoveResult(Await moveShip(7))
+                Assert.False(Await Main.ProcessShipMoveResult(Await moveShip(7)))
                 Assert.Contains("Move To sector: 1 -- Failed! [Sector 7 is not a warp of sector 1.]", LogText())
-                Await Warp(2)
+                Assert.True(Await Main.ProcessShipMoveResult(Await moveShip(2)))
                 Await Warp(5)
                 Await Warp(12)
                 Assert.Contains("A spatial anomaly in sector 12", LogText())
@@ -70,10 +70,12 @@ Public Class BridgeTests
                     Await Main.ProcessShipMoveResult(result)
                     Assert.Equal(c.Item2, CStr(Main.gridActivityLog.Rows(Main.gridActivityLog.Rows.Count - 1).Cells(2).Value))
                 Next
-                ' A banned player is shown the message and logged out.
+                ' A banned player is shown the message and logged out, and no sector is shown.
+                Main.lblHelmPort.Text = "stale"
                 Await Main.ProcessShipMoveResult(New sr(JObject.Parse("{""code"":""USER_BANNED"",""success"":false,""desc"":""You are banned.""}")))
                 Assert.Equal({"You are banned."}, Messages)
                 Assert.False(account.isLoggedIn)
+                Assert.Equal("stale", Main.lblHelmPort.Text)
             End Function)
     End Sub
 

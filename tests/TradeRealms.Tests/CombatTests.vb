@@ -209,6 +209,23 @@ Public Class CombatTests
                     Assert.Equal("Playing", device.GetValue(Nothing).PlaybackState.ToString())
                     Await WaitFor(Function() device.GetValue(Nothing).PlaybackState.ToString() = "Stopped")
                 Next
+                ' Once played, a sound lets go of its files.
+                Dim wav = IO.Path.Combine(IO.Path.GetTempPath(), "tr_played.wav")
+                IO.File.Copy("Sounds/drone_attack.wav", wav, True)
+                Dim released = Function()
+                                   Try
+                                       Using file As New IO.FileStream(wav, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None)
+                                       End Using
+                                       Return True
+                                   Catch ex As IO.IOException
+                                       Return False
+                                   End Try
+                               End Function
+                For Each play In New Action() {Sub() PlayAudio(wav, True), Sub() PlayList(wav, wav, wav)}
+                    play()
+                    Assert.False(released())
+                    Await WaitFor(released)
+                Next
                 ' With sound off, PlayAudio leaves the device alone.
                 My.MySettings.Default.soundEnabled = False
                 Dim last = device.GetValue(Nothing)

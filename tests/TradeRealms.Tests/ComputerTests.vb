@@ -83,12 +83,15 @@ Public Class ComputerTests
                 Main.txtNews.Text = ""
                 Main.btnNewsRefresh.PerformClick()
                 Await WaitFor(Function() Main.txtNews.Text.Contains("The EECC warns of Cabal forces in sector 11."))
+                ' Only the last day is asked for.
+                Assert.DoesNotContain("The Cabal retreats from sector 11.", Main.txtNews.Text)
 
                 Main.pvShipComputer.SelectedPage = Main.pvpShipsLog
                 Await WaitFor(Function() Main.txtShipsLog.Text.Contains("Sold 40 crystal at Aurora Exchange."))
                 Main.txtShipsLog.Text = ""
                 Main.btnShipsLogRefresh.PerformClick()
                 Await WaitFor(Function() Main.txtShipsLog.Text.Contains("Cabal forces sighted in sector 11."))
+                Assert.DoesNotContain("Bought 10 water at Aurora Exchange.", Main.txtShipsLog.Text)
             End Function)
     End Sub
 

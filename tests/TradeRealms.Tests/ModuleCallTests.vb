@@ -124,9 +124,10 @@ Public Class ModuleCallTests
                 Assert.True((Await modUser.RequestResetPW("rookie@localhost")).success)
                 r = Await modUser.ResetPW("rookie@localhost", "wrong", "newpass1")
                 Assert.Equal({"PASSWORD_RESET_FAILED", "False", "Wrong reset token."}, {r.code, r.success.ToString(), r.desc})
-                r = Await modUser.ResetPW("rookie@localhost", MailedToken("password reset token"), "newpass1")
+                ' A password may hold characters that mean something in a path.
+                r = Await modUser.ResetPW("rookie@localhost", MailedToken("password reset token"), "new/pass?1")
                 Assert.Equal("PASSWORD_RESET_SUCCESS", r.code)
-                Assert.True((Await modUser.Login("rookie@localhost", "newpass1")).success)
+                Assert.True((Await modUser.Login("rookie@localhost", "new/pass?1")).success)
             End Function)
     End Sub
 

@@ -88,6 +88,14 @@ Public Class PortTests
                 Assert.Equal("47,750", Main.lblCredits.Text)
                 Assert.Equal("0", f.lblSolTotalCost.Text)
                 f.Close()
+                ' Left before its prices arrive, a spinner counts the prices known so far.
+                f = New frmSol()
+                f.Show()
+                TypeInto(f.spnSolHolds, 3)
+                f.spnSolFuelUnit.Focus()
+                Assert.Equal("0", f.lblSolTotalCost.Text)
+                Await WaitFor(Function() f.lblSolFlashWarpCost.Text <> "--")
+                f.Close()
             End Function)
     End Sub
 
