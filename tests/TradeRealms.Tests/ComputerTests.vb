@@ -152,8 +152,10 @@ Public Class ComputerTests
                                                  f.txtP2Sector.Text = "2"
                                                  f.btnConfirm.PerformClick()
                                              End Sub)
+                Dim bays = Main.lvDeviceBays.Items(0)
                 ClickRow(Main.gridDeviceBay, 102)
-                Await WaitFor(Function() LogText().Contains("Sector 2: Aurora Exchange."))
+                ' The bay list is made anew once the ship is shown after the scan.
+                Await WaitFor(Function() LogText().Contains("Sector 2: Aurora Exchange.") AndAlso Main.lvDeviceBays.Items(0) IsNot bays)
 
                 ' Message Beacon in bay 2: free text, left in the sector.
                 Main.lvDeviceBays.SelectedIndex = 1

@@ -15,7 +15,9 @@ Public Class PortTests
     Private Shared Async Function Dock(Of T As Form)() As Task(Of T)
         Dim shown As T = Nothing
         Answer(Of T)(Sub(f) shown = f)
-        Main.btnBridgeDockAtPort.PerformClick()
+        ' Posted: when the dock reply is already in, the click opens the port at once, and its
+        ' dialog loop would hold this method until the port closes.
+        Main.BeginInvoke(New Action(AddressOf Main.btnBridgeDockAtPort.PerformClick))
         Await WaitFor(Function() shown IsNot Nothing)
         Return shown
     End Function
@@ -91,6 +93,7 @@ Public Class PortTests
                 ' Left before its prices arrive, a spinner counts the prices known so far.
                 f = New frmSol()
                 f.Show()
+                f.lblSolHoldCost.Text = "--" ' as before its price arrives, should the reply already be in
                 TypeInto(f.spnSolHolds, 3)
                 f.spnSolFuelUnit.Focus()
                 Assert.Equal("0", f.lblSolTotalCost.Text)
