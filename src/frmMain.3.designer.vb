@@ -1,4 +1,0 @@
-Partial Class frmMain
-    Inherits Telerik.WinControls.UI.RadForm
-
-End Class
