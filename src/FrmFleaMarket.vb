@@ -76,7 +76,7 @@ Public Class FrmFleaMarket
         End If
     End Sub
 
-    Private Async Function DisplayItems() As Task(Of Boolean)
+    Private Async Function DisplayItems() As Task
         'displays flea market items for sale/purchase
         Await modFleaMarket.DisplayInventory(gridFleaMarket)
 

@@ -66,8 +66,8 @@ Partial Public Class frmMain
                 ShipDestroyed()
                 Dim attackResult As attackResult_ = JsonConvert.DeserializeObject(Of attackResult_)(result.data)
                 RadMessageBox.Show(Me, String.Format("After foolishly moving your ship into a hostile sector, your defenses were defeated and your ship has been destroyed! " &
-                            Chr(13) & Chr(10) &
-                            "If it makes you feel any better, at you at least managed to destroy {0} drones and {1} mines before you and your crew were teleported to Sol to lick your wounds and think about what you've done..." & Chr(13) & Chr(10) & Chr(13) & Chr(10) &
+                            vbCrLf &
+                            "If it makes you feel any better, at you at least managed to destroy {0} drones and {1} mines before you and your crew were teleported to Sol to lick your wounds and think about what you've done..." & vbCrLf & vbCrLf &
                             "You must now purchase another warship from Starbase Prime!", attackResult.defenseDronesLost, attackResult.defenseMinesLost), "Ship Destroyed", MessageBoxButtons.OK, RadMessageIcon.Error)
                 Return False
             Case "ATTACK_SECTOR_SUCCESS"

@@ -22,9 +22,7 @@ Partial Public Class frmMain
     End Function
 
     Private Async Sub btnShipsLogRefresh_Click(sender As Object, e As EventArgs) Handles btnShipsLogRefresh.Click
-        Dim Self As frmMain = Me
-        Self.DisplayShipLogs(Await GetShipsLog())
-        Self = Nothing
+        DisplayShipLogs(Await GetShipsLog())
     End Sub
     ''' <summary>
     ''' Returns an empty list when the call fails or throws, so the display is cleared rather than
@@ -46,16 +44,14 @@ Partial Public Class frmMain
     End Function
 
     Private Async Sub btnNewsRefresh_Click(sender As Object, e As EventArgs) Handles btnNewsRefresh.Click
-        Dim Self As frmMain = Me
-        Await Self.DisplayNews(Await GetNews())
-        Self = Nothing
+        Await DisplayNews(Await GetNews())
     End Sub
     Private Async Function DisplayNews(ByVal NewsItems As List(Of modShipComputer.NewsItem_)) As Task
         Me.txtNews.Text = ""
         ' Deserializing a JSON null yields Nothing, so the news box is left cleared in that case.
         If IsNothing(NewsItems) = True Then Exit Function
         For Each newsitem As modShipComputer.NewsItem_ In NewsItems
-            Me.txtNews.Text &= String.Format("{0}", newsitem.Message) & vbCrLf
+            Me.txtNews.Text &= newsitem.Message & vbCrLf
         Next
         ' Move the caret to the end and scroll so the last item is visible.
         Me.txtNews.SelectionStart = Me.txtNews.Text.Length : Me.txtNews.ScrollToCaret()
@@ -83,16 +79,12 @@ Partial Public Class frmMain
             DisplayDeviceConfigurations()
             Exit Sub
         ElseIf pvShipComputer.SelectedPage.Name = "pvpShipsLog" Then
-            Dim Self As frmMain = Me
-            Self.DisplayShipLogs(Await GetShipsLog())
-            Self = Nothing
+            DisplayShipLogs(Await GetShipsLog())
             Exit Sub
         ElseIf pvShipComputer.SelectedPage.Name = "pvpGalacticNewspaper" Then
-            Dim Self As frmMain = Me
             ' Await resumes on the UI context, so DisplayNews updates the text box on the UI
             ' thread.
-            Await Self.DisplayNews(Await GetNews())
-            Self = Nothing
+            Await DisplayNews(Await GetNews())
             Exit Sub
         End If
 

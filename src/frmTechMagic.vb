@@ -27,7 +27,7 @@ Public Class frmTechMagic
         ' Cells(0) is the hidden tmDeviceId column, the first column added in the designer; adding
         ' a column ahead of it would send the wrong value as the id. Only the first selected row
         ' is used.
-        Dim deviceId As Integer = CType(gridTechMagic.SelectedRows(0).Cells(0).Value, Integer)
+        Dim deviceId As Integer = gridTechMagic.SelectedRows(0).Cells(0).Value
 
         Dim response As sr = Await modPortTechMagic.BuyDevice(deviceId)
 
@@ -45,7 +45,7 @@ Public Class frmTechMagic
 
         If gridTechMagic.SelectedRows.Count < 1 Then Exit Sub
 
-        Dim deviceId As Integer = CType(gridTechMagic.SelectedRows(0).Cells(0).Value, Integer)
+        Dim deviceId As Integer = gridTechMagic.SelectedRows(0).Cells(0).Value
 
         Dim response As sr = Await modPortTechMagic.SellDevice(deviceId)
 

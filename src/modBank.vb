@@ -56,7 +56,6 @@ Module modBank
     End Function
 
     Friend Async Function Deposit(AccountId As String, Amount As String) As Task(Of sr)
-        Dim list_ As New List(Of bankAccount_)
         Dim result As sr
         Try
             Dim rsp = Await GetData($"/game/bank/account/{AccountId}/deposit/{Amount}")
@@ -70,7 +69,6 @@ Module modBank
     End Function
 
     Friend Async Function Withdraw(AccountId As String, Amount As String) As Task(Of sr)
-        Dim list_ As New List(Of bankAccount_)
         Dim result As sr
         Try
             Dim rsp = Await GetData($"/game/bank/account/{AccountId}/withdraw/{Amount}")
@@ -82,7 +80,6 @@ Module modBank
     End Function
 
     Friend Async Function CloseAccount(AccountId As String) As Task(Of sr)
-        Dim list_ As New List(Of bankAccount_)
         Dim result As sr
         Try
             Dim rsp = Await GetData($"/game/bank/account/{AccountId}/close")

@@ -28,11 +28,11 @@ Module modFleaMarket
     End Function
 
     Friend Async Function BuyDevice(deviceId As Integer) As Task(Of sr)
-        Return New sr(Newtonsoft.Json.Linq.JObject.Parse(Await modServerAPI.GetData("/game/port/fleamarket/buy/" & CStr(deviceId))))
+        Return New sr(Newtonsoft.Json.Linq.JObject.Parse(Await modServerAPI.GetData("/game/port/fleamarket/buy/" & deviceId)))
     End Function
 
     Friend Async Function SellDevice(deviceId As Integer) As Task(Of sr)
-        Return New sr(Newtonsoft.Json.Linq.JObject.Parse(Await modServerAPI.GetData("/game/port/fleamarket/sell/" & CStr(deviceId))))
+        Return New sr(Newtonsoft.Json.Linq.JObject.Parse(Await modServerAPI.GetData("/game/port/fleamarket/sell/" & deviceId)))
     End Function
 
 End Module

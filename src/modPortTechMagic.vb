@@ -17,7 +17,7 @@ Module modPortTechMagic
         Public Property IsActive As Boolean
     End Structure
 
-    Friend Async Function DisplayInventory(grid As Telerik.WinControls.UI.RadGridView) As Task(Of Task())
+    Friend Async Function DisplayInventory(grid As Telerik.WinControls.UI.RadGridView) As Task
 
         deviceList.Clear()
         deviceList = Await GetInventory()
@@ -48,17 +48,15 @@ Module modPortTechMagic
     ''' </summary>
     Friend Async Function BuyDevice(deviceId As Integer) As Task(Of sr)
 
-        Dim buf As String = Await modServerAPI.GetData("/game/port/techmagic/buy/" & CStr(deviceId))
-        Dim res As New sr(Newtonsoft.Json.Linq.JObject.Parse(buf))
-        Return res
+        Dim buf As String = Await modServerAPI.GetData("/game/port/techmagic/buy/" & deviceId)
+        Return New sr(Newtonsoft.Json.Linq.JObject.Parse(buf))
 
     End Function
 
     Friend Async Function SellDevice(deviceId As Integer) As Task(Of sr)
 
-        Dim buf As String = Await modServerAPI.GetData("/game/port/techmagic/sell/" & CStr(deviceId))
-        Dim res As New sr(Newtonsoft.Json.Linq.JObject.Parse(buf))
-        Return res
+        Dim buf As String = Await modServerAPI.GetData("/game/port/techmagic/sell/" & deviceId)
+        Return New sr(Newtonsoft.Json.Linq.JObject.Parse(buf))
 
     End Function
 

@@ -19,8 +19,7 @@ Module modSectorDeploy
         ' JObject.Parse throws if the reply is not a single JSON object, so an empty body or a
         ' top-level array fails here and the exception reaches the caller through the awaited
         ' task.
-        Dim jatset As sr = New sr(Newtonsoft.Json.Linq.JObject.Parse(json))
-        Return jatset
+        Return New sr(Newtonsoft.Json.Linq.JObject.Parse(json))
 
     End Function
 
@@ -31,8 +30,7 @@ Module modSectorDeploy
                 }
 
         Dim json As String = Await modServerAPI.PostData("/game/deploy/gate_warp", Encoding.UTF8, Newtonsoft.Json.JsonConvert.SerializeObject(body), "application/json")
-        Dim jatset As sr = New sr(Newtonsoft.Json.Linq.JObject.Parse(json))
-        Return jatset
+        Return New sr(Newtonsoft.Json.Linq.JObject.Parse(json))
 
     End Function
 
@@ -43,8 +41,7 @@ Module modSectorDeploy
                 }
         Dim json As String = Await modServerAPI.PostData("/game/deploy/flash_warp", Encoding.UTF8, Newtonsoft.Json.JsonConvert.SerializeObject(body), "application/json")
 
-        Dim jatset As sr = New sr(Newtonsoft.Json.Linq.JObject.Parse(json))
-        Return jatset
+        Return New sr(Newtonsoft.Json.Linq.JObject.Parse(json))
 
     End Function
     Public Async Function DeployGenesisDevice(planetName As String) As Task(Of sr)
@@ -53,8 +50,7 @@ Module modSectorDeploy
         ' The planet name is escaped, so that it stays one segment of the path.
         Dim API As String = String.Format(url, Uri.EscapeDataString(planetName))
         Dim json As String = Await modServerAPI.GetData(API)
-        Dim jatset As sr = New sr(Newtonsoft.Json.Linq.JObject.Parse(json))
-        Return jatset
+        Return New sr(Newtonsoft.Json.Linq.JObject.Parse(json))
 
     End Function
 
@@ -64,8 +60,7 @@ Module modSectorDeploy
         ' For Amount 50 the path is "/game/deploy/drones/50/status/" followed by DroneStatus.
         Dim API As String = String.Format(url, Amount, DroneStatus)
         Dim json As String = Await modServerAPI.GetData(API)
-        Dim jatset As sr = New sr(Newtonsoft.Json.Linq.JObject.Parse(json))
-        Return jatset
+        Return New sr(Newtonsoft.Json.Linq.JObject.Parse(json))
 
     End Function
 
@@ -74,8 +69,7 @@ Module modSectorDeploy
         Dim url As String = "/game/undeploy/drones/{0}"
         Dim API As String = String.Format(url, Amount)
         Dim json As String = Await modServerAPI.GetData(API)
-        Dim jatset As sr = New sr(Newtonsoft.Json.Linq.JObject.Parse(json))
-        Return jatset
+        Return New sr(Newtonsoft.Json.Linq.JObject.Parse(json))
 
     End Function
     Public Async Function DeployMines(Amount As Integer, MineStatus As String) As Task(Of sr)
@@ -83,8 +77,7 @@ Module modSectorDeploy
         Dim url As String = "/game/deploy/mines/{0}/status/{1}"
         Dim API As String = String.Format(url, Amount, MineStatus)
         Dim json As String = Await modServerAPI.GetData(API)
-        Dim jatset As sr = New sr(Newtonsoft.Json.Linq.JObject.Parse(json))
-        Return jatset
+        Return New sr(Newtonsoft.Json.Linq.JObject.Parse(json))
 
     End Function
 
@@ -93,8 +86,7 @@ Module modSectorDeploy
         Dim url As String = "/game/undeploy/mines/{0}"
         Dim API As String = String.Format(url, Amount)
         Dim json As String = Await modServerAPI.GetData(API)
-        Dim jatset As sr = New sr(Newtonsoft.Json.Linq.JObject.Parse(json))
-        Return jatset
+        Return New sr(Newtonsoft.Json.Linq.JObject.Parse(json))
 
     End Function
 

@@ -26,8 +26,6 @@ Module modStarbasePrime
     ''' </summary>
     Friend Async Function ListWarships() As Task(Of sr)
 
-        Dim WarshipList As New List(Of warshipRank_)
-
         Dim serverResponse = Await GetWarshipList()
         If serverResponse.success = True Then
 

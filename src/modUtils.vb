@@ -164,8 +164,7 @@ Module modUtils
     Friend Function GetAppVersion() As String
         Dim myAssembly As Reflection.Assembly = Reflection.Assembly.GetExecutingAssembly
         Dim myVersionInfo As FileVersionInfo = FileVersionInfo.GetVersionInfo(myAssembly.Location)
-        Dim I = myVersionInfo.FileVersion
-        Return I
+        Return myVersionInfo.FileVersion
     End Function
 
     Private Function BuildProductVersion() As Version
@@ -192,7 +191,6 @@ Module modUtils
         Dim versionString As String = t.Assembly.
         GetCustomAttributes(GetType(AssemblyInformationalVersionAttribute), False).
         Cast(Of AssemblyInformationalVersionAttribute)().First().InformationalVersion
-        Dim x As Integer = 1
     End Function
 
     Friend Sub StartProcess(ByVal filename As String)
