@@ -45,10 +45,10 @@ Public Class FrmApplyForWarship
     ''' </summary>
     Private Async Sub CreateShip()
         Try
-            Dim validateResult = Await modShip.CreateShip(txtShipName.Text)
+            Dim result = Await modShip.CreateShip(txtShipName.Text)
 
-            If Not validateResult.success Then
-                RadMessageBox.Show(validateResult.desc, "Ship Creation Failed!",
+            If Not result.success Then
+                RadMessageBox.Show(result.desc, "Ship Creation Failed!",
                                  MessageBoxButtons.OK, RadMessageIcon.Error)
                 Exit Sub
             End If

@@ -6,8 +6,6 @@ Partial Public Class frmMain
 
     Private Async Sub btnDeployItem_Click(sender As Object, e As EventArgs) Handles btnDeployItem.Click
         If ddDeployItem.SelectedIndex < 0 Then Exit Sub
-        Dim deployedUsername As String = ""
-        Dim success As sr
         ' Beeps stay off while the deploy dialogs run and are switched back on before every exit
         ' from this handler.
         RadMessageBox.Instance.EnableBeep = False
@@ -23,7 +21,7 @@ Partial Public Class frmMain
                     RadMessageBox.Instance.EnableBeep = True
                     Exit Sub
                 End If
-                success = Await DeployGenesisDevice(planetName)
+                Await DeployGenesisDevice(planetName)
             Case "ATTACK DRONES"
                 frmDeployDrones.ShowDialog()
             Case "SECTOR MINES"
@@ -40,19 +38,18 @@ Partial Public Class frmMain
     Private Async Sub btnUndeployItem_Click(sender As Object, e As EventArgs) Handles btnUndeployItem.Click
         If ddDeployItem.SelectedIndex < 0 Then Exit Sub
         RadMessageBox.Instance.EnableBeep = False
-        Dim deployedUsername As String = ""
         Select Case ddDeployItem.SelectedItem.Text.ToUpper
             Case "ATTACK DRONES"
                 ' The spinner value is the amount recalled.
-                Dim success = Await UnDeployAttackDrones(spnDeployAmount.Value)
-                If success.success Then
+                Dim result = Await UnDeployAttackDrones(spnDeployAmount.Value)
+                If result.success Then
                     PlayAudio("Sounds\Interface\Transition_13.wav", True)
                 Else
                     PlayAudio("Sounds\Interface\Cancel_10.wav", True)
                 End If
             Case "SECTOR MINES"
-                Dim success = Await UnDeployMines(spnDeployAmount.Value)
-                If success.success Then
+                Dim result = Await UnDeployMines(spnDeployAmount.Value)
+                If result.success Then
                     PlayAudio("Sounds\Interface\Transition_13.wav", True)
                 Else
                     PlayAudio("Sounds\Interface\Cancel_10.wav", True)
@@ -87,11 +84,11 @@ Partial Public Class frmMain
 
     Private Async Sub gridShipDevices_CellValueChanged(sender As Object, e As GridViewCellEventArgs) Handles gridShipDevices.CellValueChanged
         Try
-            Dim success As sr = Await UpdateDeviceBayId(e)
+            Dim result As sr = Await UpdateDeviceBayId(e)
 
-            If success.success = False Then
+            If result.success = False Then
                 UpdateActiveLog("Error updating ship device bay", "#F1F1F1", 11, "", "new", Date.MinValue, 0)
-                RadMessageBox.Show(success.desc, "Update Device Bay", MessageBoxButtons.OK, RadMessageIcon.Error)
+                RadMessageBox.Show(result.desc, "Update Device Bay", MessageBoxButtons.OK, RadMessageIcon.Error)
             Else
                 Await DisplayShip()
             End If

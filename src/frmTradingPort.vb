@@ -46,7 +46,7 @@ Public Class frmTradingPort
     ''' <summary>
     ''' Totals update when a spinner loses focus, not on every value change.
     ''' </summary>
-    Private Sub spnSolItem_LostFocus(sender As System.Object, e As System.EventArgs) Handles spnAmountWater.LostFocus, spnAmountCrystal.LostFocus, spnAmountMetal.LostFocus, spnAmountCarbon.LostFocus, spnAmountOxygen.LostFocus, spnAmountPower.LostFocus
+    Private Sub spnAmount_LostFocus(sender As System.Object, e As System.EventArgs) Handles spnAmountWater.LostFocus, spnAmountCrystal.LostFocus, spnAmountMetal.LostFocus, spnAmountCarbon.LostFocus, spnAmountOxygen.LostFocus, spnAmountPower.LostFocus
         If isLoading Then Exit Sub
         GetTradeTotals()
     End Sub
@@ -270,9 +270,9 @@ Public Class frmTradingPort
                 amount = spnAmountPower.Value
         End Select
 
-        Dim tradeResource As sr = Await modPort.TradeResource(selectedButton.Tag, currentSector.Port.Id, CStr(amount))
+        Dim tradeResult As sr = Await modPort.TradeResource(selectedButton.Tag, currentSector.Port.Id, amount)
 
-        If tradeResource.success Then
+        If tradeResult.success Then
             ' The ship is fetched before the sector because DisplayPortInfo reads the ship's holds
             ' and credits.
             Dim refreshShip As sr = Await modShip.RequestShipInfo 'Refresh the ship
@@ -291,7 +291,7 @@ Public Class frmTradingPort
         Else
             ' After a failed trade the screen is not refreshed, and the entered amounts stay as
             ' they are.
-            RadMessageBox.Show(Me, "Unable to complete trade: " & tradeResource.desc, "Trading Port", MessageBoxButtons.OK, Telerik.WinControls.RadMessageIcon.Error)
+            RadMessageBox.Show(Me, "Unable to complete trade: " & tradeResult.desc, "Trading Port", MessageBoxButtons.OK, Telerik.WinControls.RadMessageIcon.Error)
         End If
     End Sub
 End Class

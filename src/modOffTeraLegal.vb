@@ -31,34 +31,34 @@ Module modOffTeraLegal
 
     Friend Async Function PayDebt(ByVal debtId As Integer, amount As Integer) As Task(Of sr)
 
-        Dim jString As sr
+        Dim result As sr
         Dim json As String
 
         ' Debt id and amount travel in the URL path.
         json = Await GetData($"/game/debts/{debtId}/payment/{amount}")
-        jString = New sr(Newtonsoft.Json.Linq.JObject.Parse(json))
+        result = New sr(Newtonsoft.Json.Linq.JObject.Parse(json))
 
-        If jString.success = False Then
+        If result.success = False Then
             ' General error
 
         End If
 
-        Return jString
+        Return result
 
     End Function
 
 
     Friend Async Function CallGetDebts() As Task(Of sr)
         Dim json As String
-        Dim jString As sr
+        Dim result As sr
 
         json = Await GetData("/game/debts")
 
-        jString = New sr(Newtonsoft.Json.Linq.JObject.Parse(json))
-        If jString.success = False Then 'General server error
+        result = New sr(Newtonsoft.Json.Linq.JObject.Parse(json))
+        If result.success = False Then 'General server error
         End If
 
-        Return jString
+        Return result
 
     End Function
 
@@ -67,14 +67,14 @@ Module modOffTeraLegal
     ''' </summary>
     Friend Async Function GetDebts() As Task(Of List(Of debt_))
         Dim newDebts As New List(Of debt_)
-        Dim jString As sr
+        Dim result As sr
 
         Try
-            jString = Await CallGetDebts()
+            result = Await CallGetDebts()
 
-            If jString.success Then
+            If result.success Then
                 ' JSON property names must match debt_ members for fields to fill.
-                newDebts = Newtonsoft.Json.JsonConvert.DeserializeObject(Of List(Of debt_))(jString.data)
+                newDebts = Newtonsoft.Json.JsonConvert.DeserializeObject(Of List(Of debt_))(result.data)
             End If
         Catch ex As Exception
             LogException(ex)

@@ -42,8 +42,8 @@ Module modPlanet
         Return New sr(JObject.Parse(Await modServerAPI.GetData("/game/planet/land")))
     End Function
 
-    Friend Async Function TransferToPlanet(TransferToPlanetPayloadPayload As sectorInfo.planet_) As Task(Of sr)
-        Return New sr(JObject.Parse(Await modServerAPI.PostData("/game/planet/transfertoplanet", Encoding.UTF8, Newtonsoft.Json.JsonConvert.SerializeObject(TransferToPlanetPayloadPayload), "application/json")))
+    Friend Async Function TransferToPlanet(TransferToPlanetPayload As sectorInfo.planet_) As Task(Of sr)
+        Return New sr(JObject.Parse(Await modServerAPI.PostData("/game/planet/transfertoplanet", Encoding.UTF8, Newtonsoft.Json.JsonConvert.SerializeObject(TransferToPlanetPayload), "application/json")))
     End Function
 
 End Module
