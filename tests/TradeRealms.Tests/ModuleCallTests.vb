@@ -2,7 +2,7 @@ Imports Newtonsoft.Json
 Imports Newtonsoft.Json.Linq
 
 ''' <summary>
-''' Job 19: the module calls no screen reaches, made after logging in as a caller would make them;
+''' The module calls that no screen reaches, made after logging in as a caller would make them;
 ''' each result is what its caller reads, and the ship is fetched again to see what the stand-in did.
 ''' </summary>
 Public Class ModuleCallTests
